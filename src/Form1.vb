@@ -155,7 +155,7 @@ Public Class Form1
                 Dim tempstring() As String
                 Dim tempstring2 As String
                 tempstring = Split(ToolStripStatusLabel1.Text, "Water Height: ")
-                tempstring2 = tempstring(1)
+                tempstring2 = tempstring(1).Replace(" M", "").Replace("Default", "default")
                 File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", FolderBrowserDialog1.SelectedPath.ToString & vbNewLine & tempstring2)
             Else
                 MessageBox.Show("Grand Theft Auto IV not found!", "Error", _
