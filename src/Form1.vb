@@ -11,9 +11,9 @@ Public Class Form1
         End If
 
         For i As Integer = 1 To Len(TextBox1.Text)
-            ' A match means the input holds a rejected character. InStr is 1-based and returns 0
-            ' when the character is not found.
-            If InStr(ValidStr, Mid(TextBox1.Text, i, 1)) > 0 Then
+            ' A match means the input holds a rejected character, and a minus counts only as the
+            ' first one. InStr is 1-based and returns 0 when the character is not found.
+            If InStr(ValidStr, Mid(TextBox1.Text, i, 1)) > 0 Or (Mid(TextBox1.Text, i, 1) = "-" And i > 1) Then
                 containsSpecialcharacters = True
                 Exit For
             End If
@@ -32,10 +32,10 @@ Public Class Form1
         ' "water" into "-5".
         Dim newwaterfileString As String = oldwaterfileString.Replace("water", TextBox1.Text)
 
-        ' The directory menu handler reads the height back from this label text, so its format
-        ' matters.
-        ToolStripStatusLabel1.Text = "Water Height: " & TextBox1.Text & " M"
-
+        If Not File.Exists(My.Application.Info.DirectoryPath & "\settings.ini") Then
+            MessageBox.Show("Grand Theft Auto IV not found!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim tr2 As TextReader = New StreamReader(My.Application.Info.DirectoryPath & "\settings.ini")
         Dim strLine As String
         Dim lineOfText As String
@@ -51,10 +51,12 @@ Public Class Form1
         Dim garbage As String = CType(list2.Item(1), String)
         list2.Clear()
         Try
-            ' Settings are saved before water.dat, so when the second write fails the settings
-            ' already hold the new height.
-            System.IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", lineOfText & vbNewLine & TextBox1.Text.ToString)
+            ' water.dat is written first, so settings and the label keep the old height when it fails.
             System.IO.File.WriteAllText(lineOfText & "\common\data\water.dat", newwaterfileString)
+            System.IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", lineOfText & vbNewLine & TextBox1.Text.ToString)
+            ' The directory menu handler reads the height back from this label text, so its format
+            ' matters.
+            ToolStripStatusLabel1.Text = "Water Height: " & TextBox1.Text & " M"
         Catch
             MessageBox.Show("Can't write the file!" & vbNewLine & "Make sure you have permission to perform this action.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -67,8 +69,8 @@ Public Class Form1
         ToolTip1.SetToolTip(Button3, "Close program")
 
         ' Despite its name, this holds the characters to reject. Anything not listed passes,
-        ' including digits, minus and space.
-        ValidStr = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ!@#$%^&*()~{}[]:|<>?/.,;'\*"
+        ' including digits and minus.
+        ValidStr = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ!@#$%^&*()~{}[]:|<>?/.,;'\* +=_""`"
 
 
         If File.Exists(My.Application.Info.DirectoryPath & "\settings.ini") Then
@@ -113,6 +115,10 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If Not File.Exists(My.Application.Info.DirectoryPath & "\settings.ini") Then
+            MessageBox.Show("Grand Theft Auto IV not found!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim tr2 As TextReader = New StreamReader(My.Application.Info.DirectoryPath & "\settings.ini")
         Dim strLine As String
         Dim lineOfText As String
@@ -155,7 +161,7 @@ Public Class Form1
                 Dim tempstring() As String
                 Dim tempstring2 As String
                 tempstring = Split(ToolStripStatusLabel1.Text, "Water Height: ")
-                tempstring2 = tempstring(1).Replace(" M", "").Replace("Default", "default")
+                tempstring2 = tempstring(1).Replace(" M", "").Replace("Default", "default").Replace("unknown", "default")
                 File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", FolderBrowserDialog1.SelectedPath.ToString & vbNewLine & tempstring2)
             Else
                 MessageBox.Show("Grand Theft Auto IV not found!", "Error", _

@@ -110,6 +110,15 @@ Public Class WaterToolTests
         seen = Answering(AddressOf form.Show, DialogResult.OK, DialogResult.OK, DialogResult.OK)
         Assert.Equal("Grand Theft Auto IV not found!", seen.Last())
         Assert.False(File.Exists(Ini))
+
+        ' Until a folder is saved, Set and Default say so, and the folder menu saves the default height.
+        form.TextBox1.Text = "-5"
+        Assert.Equal(New String() {"Grand Theft Auto IV not found!"}, Answering(AddressOf form.Button1.PerformClick, DialogResult.OK))
+        Assert.Equal(New String() {"Grand Theft Auto IV not found!"}, Answering(AddressOf form.Button2.PerformClick, DialogResult.OK))
+        Assert.Equal("Water Height: unknown", form.ToolStripStatusLabel1.Text)
+        form.FolderBrowserDialog1.SelectedPath = Game
+        Answering(AddressOf form.GTAIVDirectoryToolStripMenuItem.PerformClick, DialogResult.OK)
+        Assert.Equal(New String() {Game, "default"}, File.ReadAllLines(Ini))
     End Sub
 
     <Fact>
