@@ -1,7 +1,7 @@
 Imports System.IO
 
 Public Class Form1
-    Private ValidStr As String
+    Private InvalidChars As String
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim containsSpecialcharacters As Boolean
 
@@ -13,7 +13,7 @@ Public Class Form1
         For i As Integer = 1 To Len(TextBox1.Text)
             ' A match means the input holds a rejected character, and a minus counts only as the
             ' first one. InStr is 1-based and returns 0 when the character is not found.
-            If InStr(ValidStr, Mid(TextBox1.Text, i, 1)) > 0 Or (Mid(TextBox1.Text, i, 1) = "-" And i > 1) Then
+            If InStr(InvalidChars, Mid(TextBox1.Text, i, 1)) > 0 Or (Mid(TextBox1.Text, i, 1) = "-" And i > 1) Then
                 containsSpecialcharacters = True
                 Exit For
             End If
@@ -68,9 +68,8 @@ Public Class Form1
         ToolTip1.SetToolTip(Button2, "Change water height to original")
         ToolTip1.SetToolTip(Button3, "Close program")
 
-        ' Despite its name, this holds the characters to reject. Anything not listed passes,
-        ' including digits and minus.
-        ValidStr = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ!@#$%^&*()~{}[]:|<>?/.,;'\* +=_""`"
+        ' The characters to reject. Anything not listed passes, including digits and minus.
+        InvalidChars = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ!@#$%^&*()~{}[]:|<>?/.,;'\* +=_""`"
 
 
         If File.Exists(My.Application.Info.DirectoryPath & "\settings.ini") Then
