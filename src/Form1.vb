@@ -83,12 +83,12 @@ Public Class Form1
                 counter += 1
             End While
             tr2.Close()
-            Dim str278 As String = CType(list2.Item(1), String)
-            If str278 = "default" Then
+            Dim waterHeight As String = CType(list2.Item(1), String)
+            If waterHeight = "default" Then
                 ToolStripStatusLabel1.Text = "Water Height: Default"
             Else
-                ToolStripStatusLabel1.Text = "Water Height: " & str278 & " M"
-                TextBox1.Text = str278
+                ToolStripStatusLabel1.Text = "Water Height: " & waterHeight & " M"
+                TextBox1.Text = waterHeight
             End If
             list2.Clear()
         Else
@@ -124,7 +124,6 @@ Public Class Form1
         Dim lineOfText2 As String
         Dim list2 As New ArrayList()
         Dim counter As Integer
-        Const str2 As String = "default"
         While tr2.Peek() <> -1
             strLine = tr2.ReadLine()
             list2.Add(strLine)
@@ -141,7 +140,7 @@ Public Class Form1
             waterfile.Close()
             ' This is reached only when the water file write did not throw, so settings say
             ' "default" only after a restore.
-            System.IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", lineOfText & vbNewLine & str2)
+            System.IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", lineOfText & vbNewLine & "default")
             ToolStripStatusLabel1.Text = "Water Height: Default"
         Catch
             MessageBox.Show("Can't write the file!" & vbNewLine & "Make sure you have permission to perform this action.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -157,11 +156,11 @@ Public Class Form1
         ' Cancel leaves the stored folder and height unchanged.
         If Not result = DialogResult.Cancel Then
             If File.Exists(FolderBrowserDialog1.SelectedPath.ToString & "\GTAIV.exe") Then
-                Dim tempstring() As String
-                Dim tempstring2 As String
-                tempstring = Split(ToolStripStatusLabel1.Text, "Water Height: ")
-                tempstring2 = tempstring(1).Replace(" M", "").Replace("Default", "default").Replace("unknown", "default")
-                File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", FolderBrowserDialog1.SelectedPath.ToString & vbNewLine & tempstring2)
+                Dim labelParts() As String
+                Dim waterHeight As String
+                labelParts = Split(ToolStripStatusLabel1.Text, "Water Height: ")
+                waterHeight = labelParts(1).Replace(" M", "").Replace("Default", "default").Replace("unknown", "default")
+                File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", FolderBrowserDialog1.SelectedPath.ToString & vbNewLine & waterHeight)
             Else
                 MessageBox.Show("Grand Theft Auto IV not found!", "Error", _
                                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
