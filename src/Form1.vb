@@ -26,7 +26,7 @@ Public Class Form1
         End If
 
 
-        Dim oldwaterfileString As String = My.Resources.water_nieuw.ToString
+        Dim oldwaterfileString As String = My.Resources.water_nieuw
         ' Every occurrence of "water" in the template resource becomes the typed text, so the
         ' template may use that word only where the height goes. For example, typing -5 turns each
         ' "water" into "-5".
@@ -47,13 +47,13 @@ Public Class Form1
             counter += 1
         End While
         tr2.Close()
-        lineOfText = CType(list2.Item(0), String)
-        Dim garbage As String = CType(list2.Item(1), String)
+        lineOfText = list2.Item(0)
+        Dim garbage As String = list2.Item(1)
         list2.Clear()
         Try
             ' water.dat is written first, so settings and the label keep the old height when it fails.
             System.IO.File.WriteAllText(lineOfText & "\common\data\water.dat", newwaterfileString)
-            System.IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", lineOfText & vbNewLine & TextBox1.Text.ToString)
+            System.IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", lineOfText & vbNewLine & TextBox1.Text)
             ' The directory menu handler reads the height back from this label text, so its format
             ' matters.
             ToolStripStatusLabel1.Text = "Water Height: " & TextBox1.Text & " M"
@@ -83,7 +83,7 @@ Public Class Form1
                 counter += 1
             End While
             tr2.Close()
-            Dim waterHeight As String = CType(list2.Item(1), String)
+            Dim waterHeight As String = list2.Item(1)
             If waterHeight = "default" Then
                 ToolStripStatusLabel1.Text = "Water Height: Default"
             Else
@@ -102,8 +102,8 @@ Public Class Form1
                 FolderBrowserDialog1.ShowDialog()
                 ' Only a folder containing GTAIV.exe is saved. Otherwise no settings file is
                 ' written, and the next start asks again.
-                If File.Exists(FolderBrowserDialog1.SelectedPath.ToString & "\GTAIV.exe") Then
-                    File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", FolderBrowserDialog1.SelectedPath.ToString & vbNewLine & "default")
+                If File.Exists(FolderBrowserDialog1.SelectedPath & "\GTAIV.exe") Then
+                    File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", FolderBrowserDialog1.SelectedPath & vbNewLine & "default")
                 Else
                     MessageBox.Show("Grand Theft Auto IV not found!", "Error", _
                                                    MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -130,8 +130,8 @@ Public Class Form1
             counter = counter + 1
         End While
         tr2.Close()
-        lineOfText = CType(list2.Item(0), String)
-        lineOfText2 = CType(list2.Item(1), String)
+        lineOfText = list2.Item(0)
+        lineOfText2 = list2.Item(1)
         list2.Clear()
         Try
             ' FileMode.Create replaces any existing water.dat with the embedded bytes.
@@ -155,12 +155,12 @@ Public Class Form1
         Dim result As DialogResult = FolderBrowserDialog1.ShowDialog()
         ' Cancel leaves the stored folder and height unchanged.
         If Not result = DialogResult.Cancel Then
-            If File.Exists(FolderBrowserDialog1.SelectedPath.ToString & "\GTAIV.exe") Then
+            If File.Exists(FolderBrowserDialog1.SelectedPath & "\GTAIV.exe") Then
                 Dim labelParts() As String
                 Dim waterHeight As String
                 labelParts = Split(ToolStripStatusLabel1.Text, "Water Height: ")
                 waterHeight = labelParts(1).Replace(" M", "").Replace("Default", "default").Replace("unknown", "default")
-                File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", FolderBrowserDialog1.SelectedPath.ToString & vbNewLine & waterHeight)
+                File.WriteAllText(My.Application.Info.DirectoryPath & "\settings.ini", FolderBrowserDialog1.SelectedPath & vbNewLine & waterHeight)
             Else
                 MessageBox.Show("Grand Theft Auto IV not found!", "Error", _
                                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
